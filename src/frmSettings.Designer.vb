@@ -143,17 +143,17 @@ Partial Class frmSettings
         '
         'txtWindowY
         '
-        Me.txtWindowY.Location = New System.Drawing.Point(79, 19)
+        Me.txtWindowY.Location = New System.Drawing.Point(79, 45)
         Me.txtWindowY.Name = "txtWindowY"
         Me.txtWindowY.Size = New System.Drawing.Size(50, 20)
-        Me.txtWindowY.TabIndex = 2
+        Me.txtWindowY.TabIndex = 4
         '
         'txtWindowX
         '
-        Me.txtWindowX.Location = New System.Drawing.Point(79, 45)
+        Me.txtWindowX.Location = New System.Drawing.Point(79, 19)
         Me.txtWindowX.Name = "txtWindowX"
         Me.txtWindowX.Size = New System.Drawing.Size(50, 20)
-        Me.txtWindowX.TabIndex = 4
+        Me.txtWindowX.TabIndex = 2
         '
         'lblWindowSize
         '
