@@ -59,6 +59,31 @@ Public Class JobTests
     End Sub
 
     <Fact>
+    Public Sub LaunchButtonInTheWindowRunsTheGameAndBacksUpItsSave()
+        Dim strGameFolder As String = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
+        Dim strGameExe As String = Path.Combine(strGameFolder, "StandInGame.exe")
+        Directory.CreateDirectory(strGameFolder)
+        File.Copy(Path.Combine(LauncherFolder(), "game", "StandInGame.exe"), strGameExe)
+        File.WriteAllText(strSettingsPath, WindowLine() & vbCrLf &
+                          Join(New String() {"True", "A", "Game A", strGameExe, Path.Combine(strGameFolder, "saves"),
+                                             "^slot\d+\.sav$", "False", "False", "True", "12", "12", "120", "60", strImagePath}, vbTab))
+
+        ' Once the window is up, click the game's launch button, then close the window
+        Dim objClick As EventHandler = Nothing
+        objClick = Sub()
+                       RemoveHandler Application.Idle, objClick
+                       Dim frmWindow As Form = Application.OpenForms(0)
+                       DirectCast(frmWindow.Controls("btnLaunchA"), Button).PerformClick()
+                       frmWindow.Close()
+                   End Sub
+        AddHandler Application.Idle, objClick
+        modMain.Main()
+
+        Assert.Equal("1", File.ReadAllText(Path.Combine(strGameFolder, "saves", "backups", "child", "slot1.sav")))
+        Directory.Delete(strGameFolder, True)
+    End Sub
+
+    <Fact>
     Public Sub BackupRotatesChildParentGrandparentAndArchive()
         Dim strSaves As String = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
         Dim strBackups As String = Path.Combine(strSaves, "backups")
