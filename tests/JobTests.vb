@@ -64,9 +64,7 @@ Public Class JobTests
         Dim strGameExe As String = Path.Combine(strGameFolder, "StandInGame.exe")
         Directory.CreateDirectory(strGameFolder)
         File.Copy(Path.Combine(LauncherFolder(), "game", "StandInGame.exe"), strGameExe)
-        File.WriteAllText(strSettingsPath, WindowLine() & vbCrLf &
-                          Join(New String() {"True", "A", "Game A", strGameExe, Path.Combine(strGameFolder, "saves"),
-                                             "^slot\d+\.sav$", "False", "False", "True", "12", "12", "120", "60", strImagePath}, vbTab))
+        File.WriteAllText(strSettingsPath, WindowLine() & vbCrLf & GameLine("True", "A", strGameExe, Path.Combine(strGameFolder, "saves")))
 
         ' Once the window is up, click the game's launch button, then close the window
         Dim objClick As EventHandler = Nothing

@@ -22,10 +22,12 @@ Public MustInherit Class clsSettingsFileTest
     End Function
 
     ''' <summary>
-    ''' A game whose button lies at (12, 12), 120 x 60, and whose saves lie in the test's folder
+    ''' A game whose button lies at (12, 12), 120 x 60; unless given, its exe is missing and its
+    ''' saves lie in the test's folder
     ''' </summary>
-    Protected Function GameLine(ByVal strInstalled As String, ByVal strKey As String) As String
-        Return Join(New String() {strInstalled, strKey, "Game " & strKey, strExePath, AppDomain.CurrentDomain.BaseDirectory,
+    Protected Function GameLine(ByVal strInstalled As String, ByVal strKey As String,
+                                Optional ByVal strGameExePath As String = Nothing, Optional ByVal strSavedGamesPath As String = Nothing) As String
+        Return Join(New String() {strInstalled, strKey, "Game " & strKey, If(strGameExePath, strExePath), If(strSavedGamesPath, AppDomain.CurrentDomain.BaseDirectory),
                                   "^slot\d+\.sav$", "True", "False", "True", "12", "12", "120", "60", strImagePath}, vbTab)
     End Function
 
