@@ -16,8 +16,9 @@ Public Class frmGameSettings
             chkIsInstalled.Checked = .IsInstalled
             txtGameID.Text = .Key
             txtGameName.Text = .Name
-            txtGameEXEPath.Text = .EXEFileInfo.FullName
-            If Not IO.File.Exists(.EXEFileInfo.FullName) Then txtGameEXEPath.BackColor = Color.LightPink
+            ' A game just added has no executable yet, and its box starts empty and pink.
+            txtGameEXEPath.Text = .EXEFileInfo?.FullName
+            If Not IO.File.Exists(.EXEFileInfo?.FullName) Then txtGameEXEPath.BackColor = Color.LightPink
             ' Moving the caret to the end keeps the file name of a long path visible in the narrow
             ' box.
             txtGameEXEPath.SelectionStart = txtGameEXEPath.TextLength
@@ -41,7 +42,8 @@ Public Class frmGameSettings
     End Sub
 
     Private Sub btnGameEXEPathBrowse_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnGameEXEPathBrowse.Click
-        Dim Result As String = BrowseForFile(Me, "Executable Files|*.exe", New IO.FileInfo(txtGameEXEPath.Text).DirectoryName)
+        ' FileInfo rejects an empty path, so an empty box gives the dialog no starting folder.
+        Dim Result As String = BrowseForFile(Me, "Executable Files|*.exe", If(txtGameEXEPath.Text = "", Nothing, New IO.FileInfo(txtGameEXEPath.Text).DirectoryName))
         ' VB treats Nothing and "" as equal here, so an empty result leaves the box unchanged.
         If Not Result = vbNullString Then
             txtGameEXEPath.Text = Result
@@ -60,10 +62,11 @@ Public Class frmGameSettings
                 txtGameSavedGamesPath.Text = .SelectedPath
             End If
         End With
+        SFD.Dispose()
     End Sub
 
     Private Sub btnSettingsButtonImageBrowse_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnButtonImageBrowse.Click
-        Dim Result As String = BrowseForFile(Me, "Supported Image Formats|*.bmp;*.gif;*.jpeg;*.jpg;*.png;*.tiff", New IO.FileInfo(txtButtonImagePath.Text).DirectoryName)
+        Dim Result As String = BrowseForFile(Me, "Supported Image Formats|*.bmp;*.gif;*.jpeg;*.jpg;*.png;*.tiff", If(txtButtonImagePath.Text = "", Nothing, New IO.FileInfo(txtButtonImagePath.Text).DirectoryName))
         If Not Result = vbNullString Then
             txtButtonImagePath.Text = Result
             txtButtonImagePath.SelectionStart = txtButtonImagePath.TextLength
@@ -89,9 +92,14 @@ Public Class frmGameSettings
 
     ''' <summary>
     ''' btnSave has DialogResult OK in the designer, so the dialog closes with OK after this handler
-    ''' writes every field back.
+    ''' writes every field back. An empty executable path, which FileInfo rejects, or a position or
+    ''' size box that is not a number clears the result instead, and nothing is written.
     ''' </summary>
     Private Sub btnSave_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnSave.Click
+        If txtGameEXEPath.Text = "" Or Not CheckNumberBoxes(txtButtonX, txtButtonY, txtButtonWidth, txtButtonHeight) Then
+            Me.DialogResult = Windows.Forms.DialogResult.None
+            Exit Sub
+        End If
         With objGameSettings
             .IsInstalled = chkIsInstalled.Checked
             .Key = txtGameID.Text
@@ -103,8 +111,7 @@ Public Class frmGameSettings
             .BackupDuringRun = chkBackupDuringRun.Checked
             .BackupPostRun = chkBackupPostRun.Checked
             With .ButtonSettings
-                ' CInt rounds half to even, so "12.5" becomes 12 and "13.5" becomes 14. Empty or
-                ' non-numeric text raises InvalidCastException before Location or Size is set.
+                ' CInt rounds half to even, so "12.5" becomes 12 and "13.5" becomes 14.
                 .Location = New Point(CInt(txtButtonX.Text), CInt(txtButtonY.Text))
                 .Size = New Size(CInt(txtButtonWidth.Text), CInt(txtButtonHeight.Text))
                 .BackgroundImage = txtButtonImagePath.Text

@@ -44,8 +44,10 @@ Public Class frmMain
         'Reading global settings
         With objSettings
 
-            ' Set the background image
+            ' Set the background image; the one it replaces is disposed, which frees its file
+            Dim objOldImage As Image = Me.BackgroundImage
             Me.BackgroundImage = Image.FromFile(.BackgroundImage)
+            If objOldImage IsNot Nothing Then objOldImage.Dispose()
 
             ' Set the location and size of this form
             Me.Size = .Size
@@ -63,8 +65,10 @@ Public Class frmMain
             'Reading button settings
             With .ButtonSettings
 
-                ' Set the appearance settings
+                ' Set the appearance settings, disposing the image it replaces
+                objOldImage = btnSettings.BackgroundImage
                 btnSettings.BackgroundImage = Image.FromFile(.BackgroundImage)
+                If objOldImage IsNot Nothing Then objOldImage.Dispose()
 
                 ' Set the location and size
                 btnSettings.Location = .Location
@@ -178,14 +182,21 @@ Public Class frmMain
 
         ' Every game's button is removed, not only installed ones, so buttons of games that were
         ' uninstalled in the dialog also disappear. A name with no control gives Nothing, which
-        ' Remove ignores.
+        ' Remove ignores and which is not disposed.
         Dim objGame As clsGameSettings
 
         'Remove all launch buttons
         For Each objGame In Me.colGames
 
             'Remove this button from the controls in the current window
-            Me.Controls.Remove(Me.Controls(objGame.ButtonSettings.Name))
+            Dim objButton As Control = Me.Controls(objGame.ButtonSettings.Name)
+            Me.Controls.Remove(objButton)
+
+            ' Disposing frees the button's window handle, and its image's file
+            If objButton IsNot Nothing Then
+                objButton.BackgroundImage.Dispose()
+                objButton.Dispose()
+            End If
 
         Next objGame
 

@@ -63,9 +63,8 @@ Public Class frmSettings
     End Sub
 
     Private Sub btnWindowImageBrowse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnWindowImageBrowse.Click
-        ' FileInfo rejects an empty path, so the box must already hold a path to get a starting
-        ' folder.
-        Dim strBackgroundImage As String = BrowseForFile(Me, "Supported Image Formats|*.bmp;*.gif;*.jpeg;*.jpg;*.png;*.tiff", New IO.FileInfo(txtWindowImagePath.Text).DirectoryName)
+        ' FileInfo rejects an empty path, so an empty box gives the dialog no starting folder.
+        Dim strBackgroundImage As String = BrowseForFile(Me, "Supported Image Formats|*.bmp;*.gif;*.jpeg;*.jpg;*.png;*.tiff", If(txtWindowImagePath.Text = "", Nothing, New IO.FileInfo(txtWindowImagePath.Text).DirectoryName))
 
         ' In VB, comparing to Nothing also matches an empty string, so a cancelled browse and an
         ' empty result both leave the box unchanged.
@@ -77,7 +76,7 @@ Public Class frmSettings
     End Sub
 
     Private Sub btnSettingsButtonImageBrowse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSettingsButtonImageBrowse.Click
-        Dim strBackgroundImage As String = BrowseForFile(Me, "Supported Image Formats|*.bmp;*.gif;*.jpeg;*.jpg;*.png;*.tiff", New IO.FileInfo(txtSettingsButtonImagePath.Text).DirectoryName)
+        Dim strBackgroundImage As String = BrowseForFile(Me, "Supported Image Formats|*.bmp;*.gif;*.jpeg;*.jpg;*.png;*.tiff", If(txtSettingsButtonImagePath.Text = "", Nothing, New IO.FileInfo(txtSettingsButtonImagePath.Text).DirectoryName))
 
         If strBackgroundImage <> Nothing Then
             'If file selected - store selection in textbox
@@ -94,15 +93,15 @@ Public Class frmSettings
     Private Sub btnAddGame_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAddGame.Click
         Dim objNewGame As New clsGameSettings
 
-        'Don't let them add a new game until something is selected!
-        If lstGames.SelectedItem Is Nothing Then Exit Sub
-
         'Create a frmGameSettings
         With New frmGameSettings(objNewGame)
             'Display
             If .ShowDialog(Me) = Windows.Forms.DialogResult.OK Then
-                'Add it to the collection, the list control and the listbox
-                colGames.Add(objNewGame)
+                'Add it to the collection under its key, as LoadGameSettings does, and name its button
+                colGames.Add(objNewGame, objNewGame.Key)
+                objNewGame.ButtonSettings.Name = "btnLaunch" & objNewGame.Key
+                objNewGame.ButtonSettings.Tag = objNewGame.Key
+                'Add it to the list control and the listbox
                 lstGamesList.Add(New clsListItem(objNewGame.Name, objNewGame.Key))
             End If
 
@@ -145,9 +144,15 @@ Public Class frmSettings
 
     ''' <summary>
     ''' btnSave has DialogResult OK, so the dialog closes with OK once this handler returns. All
-    ''' edits to the settings happen here, none while typing.
+    ''' edits to the settings happen here, none while typing. A position or size box that is not a
+    ''' number clears the result instead, and nothing is written.
     ''' </summary>
     Private Sub btnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSave.Click
+        If Not CheckNumberBoxes(txtWindowX, txtWindowY, txtWindowWidth, txtWindowHeight,
+                                txtSettingsButtonX, txtSettingsButtonY, txtSettingsButtonWidth, txtSettingsButtonHeight) Then
+            Me.DialogResult = Windows.Forms.DialogResult.None
+            Exit Sub
+        End If
         With objFormSettings
             'Save window settings
             .Location = New Point(txtWindowX.Text, txtWindowY.Text)

@@ -53,8 +53,25 @@ Module modFileFunctions
             .InitialDirectory = strStartPath
             .ShowDialog(frmParent)
 
-            Return .FileName
+            BrowseForFile = .FileName
         End With
+        frmBrowse.Dispose()
+    End Function
+
+    ''' <summary>
+    ''' Turns each box pink whose text is not a number, and the others white. Returns True when
+    ''' every box holds a number.
+    ''' </summary>
+    Public Function CheckNumberBoxes(ByVal ParamArray txtBoxes() As TextBox) As Boolean
+        CheckNumberBoxes = True
+        For Each txtBox As TextBox In txtBoxes
+            If IsNumeric(txtBox.Text) Then
+                txtBox.BackColor = Color.White
+            Else
+                txtBox.BackColor = Color.LightPink
+                CheckNumberBoxes = False
+            End If
+        Next
     End Function
 
 End Module

@@ -45,7 +45,8 @@ Module modMain
 
     ''' <summary>
     ''' Order: pre-run backup, start periodic thread, block until the game exits, stop thread,
-    ''' post-run backup. The caller is blocked throughout.
+    ''' post-run backup. The caller is blocked throughout. The thread is interrupted in its sleep,
+    ''' never mid-backup, and waited for, so the post-run backup starts only after it has ended.
     ''' </summary>
     Private Sub RunGame(ByRef objGameSettings As clsGameSettings)
         Dim objThreadHandel As New clsThreadHandel
@@ -60,7 +61,8 @@ Module modMain
         End If
         LaunchEXE(objGameSettings)
         If objGameSettings.BackupDuringRun Then
-            objThread.Abort()
+            objThread.Interrupt()
+            objThread.Join()
         End If
         If objGameSettings.BackupPostRun Then
             DoBackup(objGameSettings)
@@ -83,16 +85,21 @@ Module modMain
 End Module
 
 ''' <summary>
-''' Runs on its own thread. It backs up once immediately, then again after each 15-minute sleep.
+''' Runs on its own thread. It backs up once immediately, then again after each 15-minute sleep,
+''' until RunGame interrupts the sleep.
 ''' </summary>
 Class clsThreadHandel
     Friend objGameSettings As clsGameSettings
     Friend objThread As Threading.Thread
     Sub BackupDuringRun()
         Dim objTime15Minutes As New TimeSpan(0, 15, 0)
-        While objThread.IsAlive()
-            DoBackup(objGameSettings)
-            Threading.Thread.Sleep(objTime15Minutes)
-        End While
+        Try
+            While objThread.IsAlive()
+                DoBackup(objGameSettings)
+                Threading.Thread.Sleep(objTime15Minutes)
+            End While
+        Catch ex As Threading.ThreadInterruptedException
+            ' RunGame interrupts the sleep once the game has ended
+        End Try
     End Sub
 End Class

@@ -67,14 +67,10 @@ Public Class JobTests
         File.WriteAllText(strSettingsPath, WindowLine() & vbCrLf & GameLine("True", "A", strGameExe, Path.Combine(strGameFolder, "saves")))
 
         ' Once the window is up, click the game's launch button, then close the window
-        Dim objClick As EventHandler = Nothing
-        objClick = Sub()
-                       RemoveHandler Application.Idle, objClick
-                       Dim frmWindow As Form = Application.OpenForms(0)
-                       DirectCast(frmWindow.Controls("btnLaunchA"), Button).PerformClick()
-                       frmWindow.Close()
-                   End Sub
-        AddHandler Application.Idle, objClick
+        WhenModal(Of frmMain)(Sub(frmWindow)
+                                  DirectCast(frmWindow.Controls("btnLaunchA"), Button).PerformClick()
+                                  frmWindow.Close()
+                              End Sub)
         modMain.Main()
 
         Assert.Equal("1", File.ReadAllText(Path.Combine(strGameFolder, "saves", "backups", "child", "slot1.sav")))
@@ -129,6 +125,34 @@ Public Class JobTests
             With frmDialog
                 ' The box on the row of the "X" label, between it and "Size:", shows the window's X
                 Assert.Equal("100", .grpWindow.GetChildAtPoint(New Point((.lblWindowX.Right + .lblWindowSize.Left) \ 2, .lblWindowX.Top + .lblWindowX.Height \ 2)).Text)
+
+                ' An empty or non-numeric box turns pink, and nothing is saved
+                .txtWindowWidth.Text = ""
+                .txtSettingsButtonY.Text = "y"
+                .btnSave.PerformClick()
+                Assert.Equal(DialogResult.None, .DialogResult)
+                Assert.Equal(Color.LightPink, .txtWindowWidth.BackColor)
+                Assert.Equal(Color.LightPink, .txtSettingsButtonY.BackColor)
+                Assert.Equal(New Size(300, 280), objWindowSettings.Size)
+
+                ' Browsing from an empty image box opens the file dialog
+                .txtWindowImagePath.Text = ""
+                .txtSettingsButtonImagePath.Text = ""
+                Assert.Equal(2, CancelFileDialogs(.btnWindowImageBrowse, .btnSettingsButtonImageBrowse))
+
+                ' Add works with nothing selected and keeps the new game under its key
+                .btnAddGame.Visible = True
+                .lstGames.ClearSelected()
+                WhenModal(Of frmGameSettings)(Sub(frmGame)
+                                                  frmGame.txtGameID.Text = "N"
+                                                  frmGame.txtGameName.Text = "Game N"
+                                                  frmGame.txtGameEXEPath.Text = strExePath
+                                                  frmGame.btnSave.PerformClick()
+                                              End Sub)
+                .btnAddGame.PerformClick()
+                Assert.Equal("Game N", colGames("N").Name)
+                Assert.Equal("N", colGames("N").ButtonSettings.Tag)
+
                 .txtWindowX.Text = "30"
                 .txtWindowY.Text = "40"
                 .txtWindowWidth.Text = "310"
@@ -175,7 +199,20 @@ Public Class JobTests
                 .chkBackupPostRun.Checked = False
                 .txtButtonX.Text = "7"
                 .txtButtonHeight.Text = "33"
+
+                ' An empty or non-numeric box turns pink, and nothing is saved
+                .txtButtonY.Text = "y"
                 .btnSave.PerformClick()
+                Assert.Equal(DialogResult.None, .DialogResult)
+                Assert.Equal(Color.LightPink, .txtButtonY.BackColor)
+                Assert.Equal("Game A", objGame.Name)
+                .txtButtonY.Text = "12"
+                .btnSave.PerformClick()
+
+                ' Browsing from an empty path box opens the file dialog
+                .txtGameEXEPath.Text = ""
+                .txtButtonImagePath.Text = ""
+                Assert.Equal(2, CancelFileDialogs(.btnGameEXEPathBrowse, .btnButtonImageBrowse))
             End With
         End Using
         With objGame

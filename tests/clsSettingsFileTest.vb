@@ -1,3 +1,5 @@
+Imports System.Linq
+
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
 ''' <summary>
@@ -38,6 +40,36 @@ Public MustInherit Class clsSettingsFileTest
         File.WriteAllText(strSettingsPath, Join(strLines, vbCrLf))
         LoadSettings(objWindowSettings, colGames)
     End Sub
+
+    ''' <summary>
+    ''' Once a modal dialog of this type is open and waits for input, acts on it once
+    ''' </summary>
+    Protected Sub WhenModal(Of T As Form)(ByVal objAction As Action(Of T))
+        Dim objIdle As EventHandler = Nothing
+        objIdle = Sub()
+                      Dim frmModal As T = Application.OpenForms.OfType(Of T)().FirstOrDefault(Function(frmOpen) frmOpen.Modal)
+                      If frmModal IsNot Nothing Then
+                          RemoveHandler Application.Idle, objIdle
+                          objAction(frmModal)
+                      End If
+                  End Sub
+        AddHandler Application.Idle, objIdle
+    End Sub
+
+    ''' <summary>
+    ''' Presses each browse button and cancels the file dialog it opens; returns how many opened
+    ''' </summary>
+    Protected Function CancelFileDialogs(ByVal ParamArray btnBrowse() As Button) As Integer
+        Dim intOpened As Integer = 0
+        For Each btnOne As Button In btnBrowse
+            WhenModal(Of Form)(Sub(frmBrowse)
+                                   intOpened += 1
+                                   frmBrowse.Close()
+                               End Sub)
+            btnOne.PerformClick()
+        Next
+        Return intOpened
+    End Function
 
     Public Sub Dispose() Implements IDisposable.Dispose
         File.Delete(strSettingsPath)
