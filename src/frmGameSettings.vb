@@ -42,8 +42,7 @@ Public Class frmGameSettings
     End Sub
 
     Private Sub btnGameEXEPathBrowse_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnGameEXEPathBrowse.Click
-        ' FileInfo rejects an empty path, so an empty box gives the dialog no starting folder.
-        Dim Result As String = BrowseForFile(Me, "Executable Files|*.exe", If(txtGameEXEPath.Text = "", Nothing, New IO.FileInfo(txtGameEXEPath.Text).DirectoryName))
+        Dim Result As String = BrowseForFile(Me, "Executable Files|*.exe", GetFileFolder(txtGameEXEPath.Text))
         ' VB treats Nothing and "" as equal here, so an empty result leaves the box unchanged.
         If Not Result = vbNullString Then
             txtGameEXEPath.Text = Result
@@ -66,7 +65,7 @@ Public Class frmGameSettings
     End Sub
 
     Private Sub btnSettingsButtonImageBrowse_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnButtonImageBrowse.Click
-        Dim Result As String = BrowseForFile(Me, "Supported Image Formats|*.bmp;*.gif;*.jpeg;*.jpg;*.png;*.tiff", If(txtButtonImagePath.Text = "", Nothing, New IO.FileInfo(txtButtonImagePath.Text).DirectoryName))
+        Dim Result As String = BrowseForFile(Me, "Supported Image Formats|*.bmp;*.gif;*.jpeg;*.jpg;*.png;*.tiff", GetFileFolder(txtButtonImagePath.Text))
         If Not Result = vbNullString Then
             txtButtonImagePath.Text = Result
             txtButtonImagePath.SelectionStart = txtButtonImagePath.TextLength

@@ -63,8 +63,7 @@ Public Class frmSettings
     End Sub
 
     Private Sub btnWindowImageBrowse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnWindowImageBrowse.Click
-        ' FileInfo rejects an empty path, so an empty box gives the dialog no starting folder.
-        Dim strBackgroundImage As String = BrowseForFile(Me, "Supported Image Formats|*.bmp;*.gif;*.jpeg;*.jpg;*.png;*.tiff", If(txtWindowImagePath.Text = "", Nothing, New IO.FileInfo(txtWindowImagePath.Text).DirectoryName))
+        Dim strBackgroundImage As String = BrowseForFile(Me, "Supported Image Formats|*.bmp;*.gif;*.jpeg;*.jpg;*.png;*.tiff", GetFileFolder(txtWindowImagePath.Text))
 
         ' In VB, comparing to Nothing also matches an empty string, so a cancelled browse and an
         ' empty result both leave the box unchanged.
@@ -76,7 +75,7 @@ Public Class frmSettings
     End Sub
 
     Private Sub btnSettingsButtonImageBrowse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSettingsButtonImageBrowse.Click
-        Dim strBackgroundImage As String = BrowseForFile(Me, "Supported Image Formats|*.bmp;*.gif;*.jpeg;*.jpg;*.png;*.tiff", If(txtSettingsButtonImagePath.Text = "", Nothing, New IO.FileInfo(txtSettingsButtonImagePath.Text).DirectoryName))
+        Dim strBackgroundImage As String = BrowseForFile(Me, "Supported Image Formats|*.bmp;*.gif;*.jpeg;*.jpg;*.png;*.tiff", GetFileFolder(txtSettingsButtonImagePath.Text))
 
         If strBackgroundImage <> Nothing Then
             'If file selected - store selection in textbox

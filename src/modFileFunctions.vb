@@ -43,6 +43,15 @@ Module modFileFunctions
     End Function
 
     ''' <summary>
+    ''' Returns the folder of a file path. FileInfo rejects an empty path, so an empty path gives
+    ''' Nothing, and a browse dialog then has no starting folder.
+    ''' </summary>
+    Public Function GetFileFolder(ByVal strPath As String) As String
+        If strPath = "" Then Return Nothing
+        Return New FileInfo(strPath).DirectoryName
+    End Function
+
+    ''' <summary>
     ''' Returns the chosen path, or an empty string when the dialog is cancelled.
     ''' </summary>
     Public Function BrowseForFile(ByRef frmParent As Form, ByVal strFilter As String, Optional ByVal strStartPath As String = Nothing) As String
