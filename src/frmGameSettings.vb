@@ -64,7 +64,7 @@ Public Class frmGameSettings
         SFD.Dispose()
     End Sub
 
-    Private Sub btnSettingsButtonImageBrowse_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnButtonImageBrowse.Click
+    Private Sub btnButtonImageBrowse_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnButtonImageBrowse.Click
         Dim Result As String = BrowseForFile(Me, "Supported Image Formats|*.bmp;*.gif;*.jpeg;*.jpg;*.png;*.tiff", GetFileFolder(txtButtonImagePath.Text))
         If Not Result = vbNullString Then
             txtButtonImagePath.Text = Result
