@@ -51,8 +51,8 @@ Public Class frmGameSettings
     End Sub
 
     Private Sub btnGameSavedGamesPathBrowse_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnGameSavedGamesPathBrowse.Click
-        Dim SFD As New FolderBrowserDialog
-        With SFD
+        Dim frmBrowse As New FolderBrowserDialog
+        With frmBrowse
             .SelectedPath = txtGameSavedGamesPath.Text
             .ShowDialog(Me)
             ' The dialog result is not checked. On Cancel, SelectedPath still holds the text set
@@ -61,7 +61,7 @@ Public Class frmGameSettings
                 txtGameSavedGamesPath.Text = .SelectedPath
             End If
         End With
-        SFD.Dispose()
+        frmBrowse.Dispose()
     End Sub
 
     Private Sub btnButtonImageBrowse_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnButtonImageBrowse.Click
