@@ -12,7 +12,7 @@ Module modMain
         LoadSettings(objWindowSettings, colGameSettings)
 
         If CheckCommandArguments() Then
-            RunGame(CType(colGameSettings(Command()), clsGameSettings))
+            RunGame(colGameSettings(Command()))
         Else
             Application.EnableVisualStyles()
             frmWindow = New frmMain(objWindowSettings, colGameSettings)
@@ -40,7 +40,7 @@ Module modMain
     ''' LoadGameSettings.
     ''' </summary>
     Public Sub ButtonHandle(ByVal sender As Object, ByVal e As EventArgs)
-        RunGame(DirectCast(colGameSettings(sender.Tag), clsGameSettings))
+        RunGame(colGameSettings(sender.Tag))
     End Sub
 
     ''' <summary>
